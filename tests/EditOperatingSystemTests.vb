@@ -41,12 +41,12 @@ Public Class EditOperatingSystemTests
         server = Process.Start(start)
         Dim deadline = DateTime.Now.AddSeconds(60)
         Do
+            Threading.Thread.Sleep(500)
             Try
                 If client.GetAsync(pageUrl).Result.IsSuccessStatusCode Then Exit Do
-            Catch ex As AggregateException When DateTime.Now < deadline
+            Catch ex As AggregateException
             End Try
-            Threading.Thread.Sleep(500)
-        Loop
+        Loop Until DateTime.Now > deadline
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -15,7 +15,6 @@ Public Class RadAjaxPanel
 End Class
 
 Public Enum RadComboBoxFilter
-    None
     Contains
 End Enum
 
