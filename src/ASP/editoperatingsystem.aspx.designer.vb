@@ -58,14 +58,12 @@ Namespace ASP
             Head1 = ctrl
             ctrl.ID = "Head1"
             Dim link As HtmlLink = __BuildControl__control2()
-            Dim title As HtmlTitle
-            Dim literalHead As Literal
             Dim parser As IParserAccessor = ctrl
             parser.AddParsedSubObject(link)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "<script type=""text/javascript"" src=""/App_JScript/jquery-1.9.1.min.js""></script>" & vbCrLf & "<script type=""text/javascript"" src=""/App_JScript/cs_library-8136.min.js""></script>" & vbCrLf & "    "))
-            title = __BuildControl__control3()
+            Dim title As HtmlTitle = __BuildControl__control3()
             parser.AddParsedSubObject(title)
-            literalHead = __BuildControllitHead()
+            Dim literalHead As Literal = __BuildControllitHead()
             parser.AddParsedSubObject(literalHead)
             Return ctrl
         End Function
@@ -354,22 +352,18 @@ Namespace ASP
             Dim ctrl As New HtmlForm()
             form1 = ctrl
             ctrl.ID = "form1"
-            Dim scriptManager As Telerik.Web.UI.RadScriptManager
-            Dim panel As Telerik.Web.UI.RadAjaxPanel
-            Dim hiddenStart As TextBox
-            Dim hiddenEnd As TextBox
             Dim parser As IParserAccessor = ctrl
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "    "))
-            scriptManager = __BuildControlRadScriptManager1()
+            Dim scriptManager As Telerik.Web.UI.RadScriptManager = __BuildControlRadScriptManager1()
             parser.AddParsedSubObject(scriptManager)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "    <div id=""outerPageContainer"" class=""outerPageContainer"">" & vbCrLf & "        "))
-            panel = __BuildControlMainPanel()
+            Dim panel As Telerik.Web.UI.RadAjaxPanel = __BuildControlMainPanel()
             parser.AddParsedSubObject(panel)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "        "))
-            hiddenStart = __BuildControlHidden_HeartbeatStartHour()
+            Dim hiddenStart As TextBox = __BuildControlHidden_HeartbeatStartHour()
             parser.AddParsedSubObject(hiddenStart)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "        "))
-            hiddenEnd = __BuildControlHidden_HeartbeatEndHour()
+            Dim hiddenEnd As TextBox = __BuildControlHidden_HeartbeatEndHour()
             parser.AddParsedSubObject(hiddenEnd)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "        </div>" & vbCrLf & "    "))
             Return ctrl
@@ -379,14 +373,12 @@ Namespace ASP
         Private Sub __BuildControlTree(ByVal __ctrl As admin_hostsoperatingsystems_editoperatingsystem_aspx)
             __ctrl.ViewStateEncryptionMode = System.Web.UI.ViewStateEncryptionMode.Always
             InitializeCulture()
-            Dim head As HtmlHead
-            Dim pageForm As HtmlForm
             Dim parser As IParserAccessor = __ctrl
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & vbCrLf & "<!DOCTYPE html>" & vbCrLf & vbCrLf & "<html xmlns=""http://www.w3.org/1999/xhtml"">" & vbCrLf))
-            head = __BuildControlHead1()
+            Dim head As HtmlHead = __BuildControlHead1()
             parser.AddParsedSubObject(head)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "<body>" & vbCrLf & "    "))
-            pageForm = __BuildControlform1()
+            Dim pageForm As HtmlForm = __BuildControlform1()
             parser.AddParsedSubObject(pageForm)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "</body>" & vbCrLf & "</html>" & vbCrLf))
         End Sub
